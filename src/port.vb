@@ -17,8 +17,8 @@ Partial Public Class port
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If txtPort.Text.Length > 0 And cmbProt.Text.Length > 0 And txtRule.Text.Length > 0 Then
+            Dim key As RegistryKey = Nothing
             Try
-                Dim key As RegistryKey
                 ' CreateSubKey opens the List key if it exists or creates it, and needs write
                 ' access to HKEY_LOCAL_MACHINE.
                 key = Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Services\SharedAccess\Parameters\FirewallPolicy\StandardProfile\GloballyOpenPorts\List\")
@@ -51,9 +51,13 @@ Partial Public Class port
                 End If
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            Finally
+                If Not key Is Nothing Then key.Close()
             End Try
         End If
-        ' This runs whether or not a value was saved, so missing input also closes the dialog.
+        ' This runs unless a write failed above, so missing input also closes the dialog.
         Me.Close()
     End Sub
 

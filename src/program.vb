@@ -5,8 +5,9 @@ Public Class program
     Private Sub Browse(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
 
         Try
-            BrowseDialog.ShowDialog()
-            txtPath.Text = BrowseDialog.FileName
+            If BrowseDialog.ShowDialog() = DialogResult.OK Then
+                txtPath.Text = BrowseDialog.FileName
+            End If
         Catch ex As Exception
         End Try
 
@@ -15,8 +16,9 @@ Public Class program
     Private Sub bSave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         If txtPath.Text.Length > 0 And txtRule.Text.Length > 0 Then
-            Dim firewallPolicyKey As RegistryKey
-            ' Any registry failure below, such as lacking write access to HKLM, is swallowed.
+            Dim firewallPolicyKey As RegistryKey = Nothing
+            ' Any registry failure below, such as lacking write access to HKLM, is shown and the
+            ' dialog stays open.
             Try
                 'we set the key to be saved to the local machine and then we get inside the authorized programs
                 firewallPolicyKey = _
@@ -57,12 +59,15 @@ Public Class program
 
                 Close()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            Finally
+                If Not firewallPolicyKey Is Nothing Then firewallPolicyKey.Close()
             End Try
 
         End If
-        ' The dialog closes on every path: after a save, after a swallowed registry error, and
-        ' when path or description is empty, in which case nothing is written.
+        ' The dialog closes after a save, and when path or description is empty, in which case
+        ' nothing is written; a registry error leaves it open.
         Close()
     End Sub
 

@@ -25,6 +25,17 @@ Public Class DialogTests
         Return value
     End Function
 
+    'hands the next window that opens over the dialog to answer, once the modal loop runs
+    Private Function OnModal(ByVal answer As Action(Of Form)) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               answer(Application.OpenForms(Application.OpenForms.Count - 1))
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
     <Theory>
     <InlineData("Mail", "InternetRadio", True, "", TestPath & ":*:Enabled:Mail")>
     <InlineData("Mail", "LocalSubnetRadio", False, "", TestPath & ":LocalSubnet:Disabled:Mail")>
@@ -45,6 +56,24 @@ Public Class DialogTests
     End Sub
 
     <Theory>
+    <InlineData(GetType(program), "txtPath", "InternetRadio")>
+    <InlineData(GetType(port), "txtPort", "rb2", "cmbProt", "TCP")>
+    Public Sub AFailedWriteIsShownAndTheDialogStaysOpen(ByVal dialog As Type, ByVal name As String, ByVal scope As String, ByVal ParamArray more() As Object)
+        'Mono's registry refuses a value name over 255 characters
+        Dim f As Form = Fill(Fill(Activator.CreateInstance(dialog), "txtRule", "Web", name, New String("8"c, 300), scope, True), more)
+        Dim shown As String = Nothing
+        Dim t As Timer = OnModal(Sub(d)
+                                     shown = d.Text
+                                     d.Close()
+                                 End Sub)
+        CType(f.Controls("btnSave"), Button).PerformClick()
+        t.Dispose()
+        Assert.Equal(f.Text, shown)
+        Assert.False(f.IsDisposed, "Save closes the dialog after a failed write")
+        f.Close()
+    End Sub
+
+    <Theory>
     <InlineData(GetType(program), "CustomRadio", "InternetRadio")>
     <InlineData(GetType(port), "rb3", "rb1")>
     Public Sub CustomAddressBoxShowsOnlyWhileCustomIsChecked(ByVal dialog As Type, ByVal custom As String, ByVal other As String)
@@ -59,15 +88,11 @@ Public Class DialogTests
     Public Sub BrowseFillsThePathWithTheChosenFile()
         Dim chosen As String = IO.Path.GetTempFileName()
         Dim f As Form = Fill(New program)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
-                               'Mono's open dialog: the upper of its two plain ComboBoxes takes the file name
-                               Dim d As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                               d.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).OrderBy(Function(c) c.Top).First().Text = chosen
-                               d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                           End Sub
-        t.Start()
+        OnModal(Sub(d)
+                    'Mono's open dialog: the upper of its two plain ComboBoxes takes the file name
+                    d.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).OrderBy(Function(c) c.Top).First().Text = chosen
+                    d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                End Sub)
         CType(f.Controls("btnBrowse"), Button).PerformClick()
         IO.File.Delete(chosen)
         Assert.Equal(chosen, f.Controls("txtPath").Text)
