@@ -20,9 +20,9 @@ Partial Public Class port
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.btnSave = New System.Windows.Forms.Button
-        Me.rb1 = New System.Windows.Forms.RadioButton
-        Me.rb2 = New System.Windows.Forms.RadioButton
-        Me.rb3 = New System.Windows.Forms.RadioButton
+        Me.LocalSubnetRadio = New System.Windows.Forms.RadioButton
+        Me.InternetRadio = New System.Windows.Forms.RadioButton
+        Me.CustomRadio = New System.Windows.Forms.RadioButton
         Me.cmbProt = New System.Windows.Forms.ComboBox
         Me.txtCustom = New System.Windows.Forms.TextBox
         Me.cbEnabled = New System.Windows.Forms.CheckBox
@@ -43,29 +43,29 @@ Partial Public Class port
         Me.btnSave.TabIndex = 0
         Me.btnSave.Text = "Save"
         '
-        'rb1
+        'LocalSubnetRadio
         '
-        Me.rb1.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.rb1.Location = New System.Drawing.Point(16, 112)
-        Me.rb1.Name = "rb1"
-        Me.rb1.TabIndex = 1
-        Me.rb1.Text = "LocalSubnet"
+        Me.LocalSubnetRadio.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.LocalSubnetRadio.Location = New System.Drawing.Point(16, 112)
+        Me.LocalSubnetRadio.Name = "LocalSubnetRadio"
+        Me.LocalSubnetRadio.TabIndex = 1
+        Me.LocalSubnetRadio.Text = "LocalSubnet"
         '
-        'rb2
+        'InternetRadio
         '
-        Me.rb2.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.rb2.Location = New System.Drawing.Point(16, 136)
-        Me.rb2.Name = "rb2"
-        Me.rb2.TabIndex = 2
-        Me.rb2.Text = "Internet"
+        Me.InternetRadio.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.InternetRadio.Location = New System.Drawing.Point(16, 136)
+        Me.InternetRadio.Name = "InternetRadio"
+        Me.InternetRadio.TabIndex = 2
+        Me.InternetRadio.Text = "Internet"
         '
-        'rb3
+        'CustomRadio
         '
-        Me.rb3.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.rb3.Location = New System.Drawing.Point(16, 160)
-        Me.rb3.Name = "rb3"
-        Me.rb3.TabIndex = 3
-        Me.rb3.Text = "Custom"
+        Me.CustomRadio.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CustomRadio.Location = New System.Drawing.Point(16, 160)
+        Me.CustomRadio.Name = "CustomRadio"
+        Me.CustomRadio.TabIndex = 3
+        Me.CustomRadio.Text = "Custom"
         '
         'cmbProt
         '
@@ -165,9 +165,9 @@ Partial Public Class port
         Me.Controls.Add(Me.txtCustom)
         Me.Controls.Add(Me.cbEnabled)
         Me.Controls.Add(Me.cmbProt)
-        Me.Controls.Add(Me.rb3)
-        Me.Controls.Add(Me.rb2)
-        Me.Controls.Add(Me.rb1)
+        Me.Controls.Add(Me.CustomRadio)
+        Me.Controls.Add(Me.InternetRadio)
+        Me.Controls.Add(Me.LocalSubnetRadio)
         Me.Controls.Add(Me.btnSave)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
@@ -180,9 +180,9 @@ Partial Public Class port
 
     End Sub
     Friend WithEvents btnSave As System.Windows.Forms.Button
-    Friend WithEvents rb1 As System.Windows.Forms.RadioButton
-    Friend WithEvents rb2 As System.Windows.Forms.RadioButton
-    Friend WithEvents rb3 As System.Windows.Forms.RadioButton
+    Friend WithEvents LocalSubnetRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents InternetRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents CustomRadio As System.Windows.Forms.RadioButton
     Friend WithEvents cmbProt As System.Windows.Forms.ComboBox
     Friend WithEvents cbEnabled As System.Windows.Forms.CheckBox
     Friend WithEvents txtRule As System.Windows.Forms.TextBox

@@ -23,29 +23,29 @@ Partial Public Class port
                 ' access to HKEY_LOCAL_MACHINE.
                 key = Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Services\SharedAccess\Parameters\FirewallPolicy\StandardProfile\GloballyOpenPorts\List\")
                 If cbEnabled.Checked Then
-                    If rb1.Checked Then
+                    If LocalSubnetRadio.Checked Then
                         ' The value name is port:protocol, so saving the same port and protocol
                         ' again replaces that entry. The data is
                         ' port:protocol:scope:state:description, e.g.
                         ' "80:TCP:LocalSubnet:Enabled:Web".
                         key.SetValue(txtPort.Text & ":" & cmbProt.Text, txtPort.Text & ":" & cmbProt.Text & ":" & "LocalSubnet" & ":" & "Enabled" & ":" & txtRule.Text)
                     End If
-                    If rb2.Checked Then
+                    If InternetRadio.Checked Then
                         ' Scope "*" stands for any address, e.g. "80:TCP:*:Enabled:Web".
                         key.SetValue(txtPort.Text & ":" & cmbProt.Text, txtPort.Text & ":" & cmbProt.Text & ":" & "*" & ":" & "Enabled" & ":" & txtRule.Text)
                     End If
                     ' When the custom address box is empty, nothing is written.
-                    If rb3.Checked And txtCustom.Text.Length > 0 Then
+                    If CustomRadio.Checked And txtCustom.Text.Length > 0 Then
                         key.SetValue(txtPort.Text & ":" & cmbProt.Text, txtPort.Text & ":" & cmbProt.Text & ":" & txtCustom.Text & ":" & "Enabled" & ":" & txtRule.Text)
                     End If
                 Else
-                    If rb1.Checked Then
+                    If LocalSubnetRadio.Checked Then
                         key.SetValue(txtPort.Text & ":" & cmbProt.Text, txtPort.Text & ":" & cmbProt.Text & ":" & "LocalSubnet" & ":" & "Disabled" & ":" & txtRule.Text)
                     End If
-                    If rb2.Checked Then
+                    If InternetRadio.Checked Then
                         key.SetValue(txtPort.Text & ":" & cmbProt.Text, txtPort.Text & ":" & cmbProt.Text & ":" & "*" & ":" & "Disabled" & ":" & txtRule.Text)
                     End If
-                    If rb3.Checked And txtCustom.Text.Length > 0 Then
+                    If CustomRadio.Checked And txtCustom.Text.Length > 0 Then
                         key.SetValue(txtPort.Text & ":" & cmbProt.Text, txtPort.Text & ":" & cmbProt.Text & ":" & txtCustom.Text & ":" & "Disabled" & ":" & txtRule.Text)
                     End If
                 End If
@@ -61,9 +61,9 @@ Partial Public Class port
         Me.Close()
     End Sub
 
-    Private Sub rb3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb3.CheckedChanged
+    Private Sub CustomRadio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomRadio.CheckedChanged
         Try
-            If rb3.Checked = True Then
+            If CustomRadio.Checked = True Then
                 txtCustom.Visible = True
                 lcustom.Visible = True
             Else : txtCustom.Visible = False

@@ -51,13 +51,13 @@ Public Class DialogTests
     <InlineData("80", "80:TCP:LocalSubnet:Enabled:Web")>
     <InlineData("", Nothing)>
     Public Sub AddPortWritesPortProtocolScopeStateAndDescription(ByVal number As String, ByVal expected As String)
-        Dim f As Form = Fill(New port, "txtRule", "Web", "txtPort", number, "cmbProt", "TCP", "rb1", True, "cbEnabled", True)
+        Dim f As Form = Fill(New port, "txtRule", "Web", "txtPort", number, "cmbProt", "TCP", "LocalSubnetRadio", True, "cbEnabled", True)
         Assert.Equal(expected, Save(f, PortList, number & ":TCP"))
     End Sub
 
     <Theory>
     <InlineData(GetType(program), "txtPath", "InternetRadio")>
-    <InlineData(GetType(port), "txtPort", "rb2", "cmbProt", "TCP")>
+    <InlineData(GetType(port), "txtPort", "InternetRadio", "cmbProt", "TCP")>
     Public Sub AFailedWriteIsShownAndTheDialogStaysOpen(ByVal dialog As Type, ByVal name As String, ByVal scope As String, ByVal ParamArray more() As Object)
         'Mono's registry refuses a value name over 255 characters
         Dim f As Form = Fill(Fill(Activator.CreateInstance(dialog), "txtRule", "Web", name, New String("8"c, 300), scope, True), more)
@@ -75,7 +75,7 @@ Public Class DialogTests
 
     <Theory>
     <InlineData(GetType(program), "CustomRadio", "InternetRadio")>
-    <InlineData(GetType(port), "rb3", "rb1")>
+    <InlineData(GetType(port), "CustomRadio", "LocalSubnetRadio")>
     Public Sub CustomAddressBoxShowsOnlyWhileCustomIsChecked(ByVal dialog As Type, ByVal custom As String, ByVal other As String)
         Dim f As Form = Fill(Activator.CreateInstance(dialog), custom, True)
         Assert.True(f.Controls("txtCustom").Visible And f.Controls("lcustom").Visible)
